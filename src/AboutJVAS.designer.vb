@@ -132,8 +132,8 @@ Partial Class aboutJVAS
         'PictureBox7
         '
         Me.PictureBox7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.PictureBox7.Image = My.Resources.Resources.NEI_logo
-        Me.PictureBox7.InitialImage = My.Resources.Resources.NEI_logo
+        Me.PictureBox7.Image = My.Resources.Resources.SOLSATO_logo
+        Me.PictureBox7.InitialImage = My.Resources.Resources.SOLSATO_logo
         Me.PictureBox7.Location = New System.Drawing.Point(6, 385)
         Me.PictureBox7.Name = "PictureBox7"
         Me.PictureBox7.Size = New System.Drawing.Size(279, 68)

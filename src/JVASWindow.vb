@@ -48,7 +48,7 @@ Public Class JVASWindow
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
 
-        Application.Run(New JVASWindow)
+        Application.Run(JVASWindow)
     End Sub
 
     Sub New()
