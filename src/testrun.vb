@@ -29,7 +29,6 @@ Public Class testrun
         'scale for resolution
         Me.Width = JVASWindow.scr_width
         Me.Height = JVASWindow.scr_height
-        Me.Visible = True
         ' Must follow the Height assignment so the panel sits at the bottom edge of the resized
         ' form.
         pnl_answer.Location = New Point(0, Me.Height - pnl_answer.Height)

@@ -76,9 +76,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CalibrationFileForAnotherResolution_IsUncalibrated()
-        Dim screenSize As Size = SystemInformation.PrimaryMonitorSize
-        Screen.Run(Function(f) False, "<cal_values><hor>0.75</hor><vert>0.5</vert><datetime>today</datetime><last_height>" & screenSize.Height + 1 &
-                   "</last_height><last_width>" & screenSize.Width & "</last_width></cal_values>",
+        Screen.Run(Function(f) False, Screen.Calibration(0.5, 0.75, taller:=1),
                    Sub(w)
                        Assert.Equal(New Size(CInt(634 * 0.75), 317), Screen.Square(w).Size)
                        Assert.StartsWith("NOT CALIBRATED!", Screen.Square(w).Text)

@@ -14,7 +14,7 @@ Friend NotInheritable Class Screen
     Friend Shared Said As New List(Of String)
     Private Shared answer As Func(Of Form, Boolean)
     Private Shared pending As Boolean
-    Private Shared seen As New HashSet(Of Form)
+    Private Shared seen As New List(Of Form)
     Private Shared failures As New List(Of Exception)
 
     ''' <summary>
@@ -53,18 +53,21 @@ Friend NotInheritable Class Screen
                              End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
-        Dim ended As Boolean = ui.Join(TimeSpan.FromMinutes(2))
+        Dim ended As Boolean = ui.Join(TimeSpan.FromSeconds(60))
         Environment.CurrentDirectory = home
         Directory.Delete(dir, True)
-        If Not ended Then Throw New TimeoutException("The program did not end.")
+        If Not ended Then Throw New TimeoutException("The program did not end after: " & String.Join(" / ", Said), failures.FirstOrDefault())
         If failures.Count > 0 Then Throw New Exception("UI thread failed", failures(0))
     End Sub
 
     Private Shared Sub Tick(sender As Object, e As EventArgs)
         If pending Then Return
-        Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        ' The newest modal form is the one seen last, as OpenForms may list a form again after it.
+        Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        Dim top As Form = If(open.FirstOrDefault(Function(f) Not seen.Contains(f)), seen.LastOrDefault(Function(f) open.Contains(f)))
         If top Is Nothing Then Return
-        If seen.Add(top) Then
+        If Not seen.Contains(top) Then
+            seen.Add(top)
             Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Said.Add(If(text Is Nothing, top.Text, top.Text & ": " & CStr(text.GetValue(top))))
         End If
@@ -105,6 +108,12 @@ Friend NotInheritable Class Screen
             Thread.Sleep(5)
         End While
     End Sub
+
+    ''' <summary>A calibration file with these scales, for this screen or one so many pixels taller.</summary>
+    Friend Shared Function Calibration(vert As Double, hor As Double, Optional taller As Integer = 0) As String
+        Return "<cal_values><hor>" & hor & "</hor><vert>" & vert & "</vert><datetime>today</datetime><last_height>" &
+            SystemInformation.PrimaryMonitorSize.Height + taller & "</last_height><last_width>" & SystemInformation.PrimaryMonitorSize.Width & "</last_width></cal_values>"
+    End Function
 
     Friend Shared Function Square(w As JVASWindow) As Label
         Return w.Controls.OfType(Of Label)().Single()
