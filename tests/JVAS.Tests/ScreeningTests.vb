@@ -140,6 +140,7 @@ Public Class ScreeningTests
     Public Sub OnlyThresholdAnswersCount_ThreeCorrectPassAndTwoIncorrectFail()
         Dim examiner As New Examiner("CIICCC" & "IICII")
         Screening(examiner, Function(w) w.RB_5or6)
+        Assert.Equal({"Age is 5 or 6 years."}, examiner.Ages)
         Assert.Equal("RIGHT 20/100, RIGHT 20/80, RIGHT 20/32, RIGHT 20/32, RIGHT 20/32, RIGHT 20/32, LEFT 20/100, LEFT 20/80, LEFT 20/32, LEFT 20/32, LEFT 20/32", examiner.Lines())
         Assert.Equal({"PASS", "FAIL"}, examiner.Results.Single().Split("|"c).Where(Function(s) s.Length = 4))
     End Sub
