@@ -45,7 +45,8 @@ Public Class HelpTests
                  Sub(about)
                      Dim refs = about.ll_references
                      For Each link As LinkLabel.Link In refs.Links
-                         links.Add(Linked(refs, link).Substring(0, Linked(refs, link).IndexOf(" > ") + 8))
+                         Dim text As String = Linked(refs, link)
+                         links.Add(text.Substring(0, text.IndexOf(" > ") + 8))
                          If Not CStr(link.LinkData).StartsWith("www") Then Screen.Raise(refs, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link))
                      Next
                  End Sub)
