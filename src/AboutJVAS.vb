@@ -50,7 +50,7 @@ Public Class aboutJVAS
         Dim data As String = CType(e.Link.LinkData, String)
         ' The offline note is keyed to the clicked link's start offset, so it must follow any
         ' change to the instructions text.
-        If e.Link.Start = 308 Then
+        If e.Link.Start = 17 Then
             MessageBox.Show("If this computer does not have internet access, you can find a copy of the HOTV " & _
             "Matching Card in the zip file that was used to install JVAS." & vbCrLf & vbCrLf & _
             "Click OK to attempt to open web browser.")

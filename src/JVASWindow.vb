@@ -136,7 +136,7 @@ Public Class JVASWindow
         If System.IO.File.Exists("c:\JVAS2013\pcalnew.xml") = True Then
             'read the values from it
             'open the read stream
-            Dim calib_stream As FileStream
+            Dim calib_stream As FileStream = Nothing
             Dim xmlFile As XmlReader
             Try
                 calib_stream = New FileStream("c:\JVAS2013\pcalnew.xml", FileMode.Open, FileAccess.Read, FileShare.Read)
@@ -166,6 +166,7 @@ Public Class JVASWindow
                 calib_stream.Dispose()
                 calibrated = True
             Catch ex As Exception
+                If calib_stream IsNot Nothing Then calib_stream.Dispose()
                 Dim message As String = ex.GetBaseException.Message
                 MessageBox.Show(message)
             End Try

@@ -229,6 +229,7 @@ Public Class testrun
             MsgBox("Uncover LEFT eye." + vbNewLine + "Cover RIGHT eye.", , "Begin Left Eye Screening.")
             stage = "20_100"
             img_size = "20/100"
+            imgs.Clear()
             InitImgList()
             num_correct = 0
             num_incorrect = 0
