@@ -67,7 +67,7 @@ Public Class JVASWindow
         ref_square.Text = ""
         ref_square.Height = 634
         ref_square.Width = 634
-        ref_square.Location = New Point(Me.scr_width / 2# - ref_square.Width / 2#, 50)
+        ref_square.Location = New Point(Me.scr_width / 2 - ref_square.Width / 2, 50)
         ref_square.BorderStyle = BorderStyle.FixedSingle
         Me.Controls.Add(ref_square)
         ref_square.Visible = True
@@ -80,12 +80,12 @@ Public Class JVASWindow
             ' The Double result is converted to a whole number of pixels.
             ref_square.Height = Me.v_scale * 634
             ref_square.Width = Me.h_scale * 634
-            ref_square.Location = New Point(Me.scr_width / 2# - ref_square.Width / 2#, 50)
+            ref_square.Location = New Point(Me.scr_width / 2 - ref_square.Width / 2, 50)
         Else
             ref_square.Text = "Last Calibration: " + cal_datetime + vbCrLf + vbCrLf + "IMPORTANT!" + vbCrLf + "This square should measure 114mm" + vbCrLf + "on all sides." + vbCrLf + vbCrLf + "YOU MUST CALIBRATE if you change your monitor, screen resolution, or computer to avoid INACCURATE results."
             ref_square.Height = Me.v_scale * 634
             ref_square.Width = Me.h_scale * 634
-            ref_square.Location = New Point(Me.scr_width / 2# - ref_square.Width / 2#, 50)
+            ref_square.Location = New Point(Me.scr_width / 2 - ref_square.Width / 2, 50)
         End If
         '******************************************
         'Start control buttons
@@ -224,7 +224,7 @@ Public Class JVASWindow
             last_height = Windows.Forms.SystemInformation.PrimaryMonitorSize.Height
             last_width = Windows.Forms.SystemInformation.PrimaryMonitorSize.Width
             ' The width may have changed, so the square is centred again.
-            ref_square.Location = New Point(Me.scr_width / 2# - ref_square.Width / 2#, 50)
+            ref_square.Location = New Point(Me.scr_width / 2 - ref_square.Width / 2, 50)
             write_to_cal_file(last_height, last_width)
             calibrated = True
 
@@ -267,9 +267,9 @@ Public Class JVASWindow
             doc.WriteElementString("datetime", dt.ToString)
             cal_datetime = dt.ToString
             doc.WriteElementString("last_height", h.ToString)
-            Me.last_height = h.ToString
+            Me.last_height = h
             doc.WriteElementString("last_width", w.ToString)
-            Me.last_width = w.ToString
+            Me.last_width = w
             doc.WriteEndElement()
             doc.Flush()
             doc.Close()
